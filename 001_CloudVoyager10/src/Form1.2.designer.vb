@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DownloadsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadYoutubeVideoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StartPrivateBrowsingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearAllHistoryToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReportABugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TermsAndConditionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents holdprogressbar As System.Windows.Forms.Timer
+    Friend WithEvents WeatherStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm16 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bm17 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSourceToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoToBookmarkedPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bmhold As System.Windows.Forms.Timer
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+End Class
