@@ -29,4 +29,22 @@ Public Class UpdaterTests
         Assert.True(WaitFor(Function() form.IsDisposed))
         Assert.Equal({"There is no need to update. You are currently running the latest version."}, Messages)
     End Sub
+
+    <Fact>
+    Sub DownloadsAndStartsTheNewBuild()
+        Dim program As String = Reflection.Assembly.GetExecutingAssembly().Location
+        Serve("http://k002.kiwi6.com/hotlink/8hkvov77x8", "")
+        File.Copy(program, Path.Combine(Pages, "k002.kiwi6.com", "hotlink", "8hkvov77x8"), True)
+        Dim form As New Updater.Form1()
+        form.Show()
+        Assert.True(WaitFor(Function() form.Button1.Enabled))
+        form.Button1.PerformClick()
+        Assert.Equal({"Updater.exe"}, Directory.GetFiles(folder).Select(Function(name) Path.GetFileName(name)))
+        File.Copy(program, Path.Combine(folder, "Cloud Voyager 2.0.exe"))
+        Assert.True(WaitFor(Function() form.IsDisposed, 20000))
+        Assert.Equal(100, form.ProgressBar1.Value)
+        Assert.True(WaitFor(Function() File.Exists("started.txt") AndAlso File.ReadAllLines("started.txt").Length = 2))
+        Assert.Equal({"cloudvoyager.exe", "Cloud Voyager 2.0.exe"}, File.ReadAllLines("started.txt"))
+        Assert.False(File.Exists("cloudvoyager.exe"))
+    End Sub
 End Class
