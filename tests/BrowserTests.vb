@@ -1,76 +1,199 @@
-Imports Browser = Cloud_Voyager_1._0
-
+''' <summary>
+''' The browser's jobs that its first files already hold, and its start and dialogs.
+''' </summary>
 Public Class BrowserTests
-    Private ReadOnly settings As Browser.My.MySettings = Browser.My.MySettings.Default
+    Private Const A As String = "http://www.example.com/a.html"
+    Private Const B As String = "http://www.example.com/b.html"
 
     Public Sub New()
         Ui.Start()
-        settings.Reset()
-        settings.firstrun = "true"
-    End Sub
-
-    Private Function Open() As Browser.Form1
-        Browser.My.MyProject.Forms.Form1 = Nothing
-        Dim form As Browser.Form1 = Browser.My.MyProject.Forms.Form1
-        form.Show()
-        Pump(200)
-        Return form
-    End Function
-
-    Private Sub Handle(form As Form, handler As String, e As EventArgs)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, e})
-    End Sub
-
-    Private Sub Go(form As Browser.Form1, address As String)
-        form.TextBox1.Text = address
-        Handle(form, "TextBox1_KeyDown", New KeyEventArgs(Keys.Enter))
+        Serve(A, "<html><head><title>Page A</title></head><body>Hi</body></html>")
+        Serve(B, "<title>Page B</title>")
     End Sub
 
     <Fact>
     Sub WindowOpensOnTheHomePage()
-        Serve("http://www.example.com/", "<html><head><title>Example Home</title></head><body>Hi</body></html>")
-        settings.homepage = "http://www.example.com/"
-        Dim form As Browser.Form1 = Open()
-        Assert.True(WaitFor(Function() form.WebBrowser1.DocumentTitle = "Example Home"))
+        Settings.homepage = A
+        Settings.firstrun = "true"
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Assert.True(Loaded(form, A))
+        Assert.Equal("Page A", form.WebBrowser1.DocumentTitle)
         form.Close()
     End Sub
 
     <Fact>
     Sub WelcomeShowsOnce()
-        settings.firstrun = "false"
-        Open().Close()
+        ResetSettings()
+        OpenBrowser(keep:=True).Close()
         Assert.Equal({"Welcome"}, Messages)
-        Assert.Equal("true", settings.firstrun)
-        Open().Close()
+        Assert.Equal("true", Settings.firstrun)
+        OpenBrowser(keep:=True).Close()
         Assert.Equal({"Welcome"}, Messages)
     End Sub
 
     <Fact>
     Sub OptionsAreSavedAndUsedAtTheNextStart()
-        Serve("http://www.example.com/last.html", "<title>Last</title>")
-        Dim form As Browser.Form1 = Open()
-        Go(form, "http://www.example.com/last.html")
-        Assert.True(WaitFor(Function() form.TextBox1.Text = "http://www.example.com/last.html"))
-        Inputs.Enqueue("http://www.example.com/home.html")
-        AddHandler Browser.My.MyProject.Forms.Options.Load, Sub(sender, e) Browser.My.MyProject.Forms.Options.RadioButton3.Checked = True
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Go(form, A)
+        Inputs.Enqueue(B)
+        AddHandler Cloud_Voyager_1._0.My.MyProject.Forms.Options.Load, Sub(sender, e) Cloud_Voyager_1._0.My.MyProject.Forms.Options.RadioButton3.Checked = True
         form.OptionsToolStripMenuItem.PerformClick()
         form.Close()
-        settings.Reload()
-        Assert.Equal("http://www.example.com/home.html", settings.homepage)
-        Assert.Equal("restore", settings.normalstartup)
-        form = Open()
-        Assert.True(WaitFor(Function() form.WebBrowser1.DocumentTitle = "Last"))
+        Settings.Reload()
+        Assert.Equal(B, Settings.homepage)
+        Assert.Equal("restore", Settings.normalstartup)
+        form = OpenBrowser(keep:=True)
+        Assert.True(Loaded(form, A))
         form.Close()
     End Sub
 
     <Fact>
     Sub HistoryListsRecordedAddresses()
-        Serve("http://www.example.com/a.html", "<title>A</title>")
-        Dim form As Browser.Form1 = Open()
-        Go(form, "http://www.example.com/a.html")
-        Assert.True(WaitFor(Function() settings.history.Count = 1))
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Go(form, A)
         form.ViewHistoryToolStripMenuItem.PerformClick()
-        Assert.Equal({"http://www.example.com/a.html"}, Browser.My.MyProject.Forms.history.ListBox1.Items.Cast(Of String)())
+        Assert.Equal({A}, Cloud_Voyager_1._0.My.MyProject.Forms.history.ListBox1.Items.Cast(Of String)())
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub AddressBoxGoesAndTimer2RecordsAndTitles()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Go(form, A)
+        Assert.Equal("Page A", form.TabControl1.SelectedTab.Text)
+        Assert.Equal("Page A - Cloud Voyager", form.Text)
+        Assert.Equal({A}, Settings.history.Cast(Of String)())
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub AddressBoxRefusesAnEmptyAddressAndAsksBeforeAnExe()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Handle(form, "TextBox1_KeyDown", New KeyEventArgs(Keys.Enter))
+        form.TextBox1.Text = "http://www.example.com/setup.exe"
+        Handle(form, "TextBox1_KeyDown", New KeyEventArgs(Keys.Enter))
+        Pump(500)
+        Assert.Equal({"Invalid URL", "Would you like to download this file?  setup.exe", "You selected 'No'."}, Messages)
+        Assert.Equal("about:blank", Page(form).Url.ToString())
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub SearchOpensATabAtTheChosenSite()
+        Settings.searchdefault = "yahoo"
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        form.TextBox2.Text = "cats"
+        form.ToolStripButton6.PerformClick()
+        Assert.Equal(2, form.TabControl1.TabCount)
+        Assert.Equal(1, form.TabControl1.SelectedIndex)
+        Assert.True(WaitFor(Function() Page(form).Url IsNot Nothing AndAlso Page(form).Url.ToString().StartsWith("http://search.yahoo.com/search?p=cats&")))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub SearchIconMenuSavesTheChoiceAndTheNextStartShowsIt()
+        Settings.searchdefault = "none"
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Assert.Null(form.PictureBox2.Image)
+        Handle(form, "PictureBox2_Click", EventArgs.Empty)
+        Assert.True(form.ContextMenuStrip1.Visible)
+        form.YouTubeToolStripMenuItem.PerformClick()
+        Assert.False(form.ContextMenuStrip1.Visible)
+        Assert.NotNull(form.PictureBox2.Image)
+        form.Close()
+        Settings.Reload()
+        Assert.Equal("youtube", Settings.searchdefault)
+        Assert.NotNull(OpenBrowser(keep:=True).PictureBox2.Image)
+    End Sub
+
+    <Fact>
+    Sub BackForwardAndHome()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Go(form, A)
+        Go(form, B)
+        form.ToolStripButton5.PerformClick()
+        Assert.True(Loaded(form, A))
+        form.ToolStripButton4.PerformClick()
+        Assert.True(Loaded(form, B))
+        Settings.homepage = A
+        form.ToolStripButton1.PerformClick()
+        Assert.Equal(A, form.TextBox1.Text)
+        Assert.True(Loaded(form, A))
+        Assert.Equal({A, B, A}, Settings.history.Cast(Of String)())
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub TabsOpenAndCloseButNeverTheLast()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        form.NewTabToolStripMenuItem.PerformClick()
+        Assert.Equal(2, form.TabControl1.TabCount)
+        Assert.Equal(1, form.TabControl1.SelectedIndex)
+        form.CloseTab.PerformClick()
+        form.CloseTab.PerformClick()
+        Assert.Equal(1, form.TabControl1.TabCount)
+        Handle(form, "TabControl1_KeyDown", New KeyEventArgs(Keys.T))
+        Assert.Equal(2, form.TabControl1.TabCount)
+        Handle(form, "TabControl1_KeyDown", New KeyEventArgs(Keys.W))
+        Handle(form, "TabControl1_KeyDown", New KeyEventArgs(Keys.W))
+        Assert.Equal(1, form.TabControl1.TabCount)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub NewWindowStartsAnotherCopyFromItsFolder()
+        WorkIn("Cloud Voyager 1.0.exe")
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        form.NewWindowToolStripMenuItem.PerformClick()
+        Assert.Equal({"Cloud Voyager 1.0.exe"}, Started(1))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub Timer2FillsSavedLogins()
+        Serve("http://mail.example/login.html", "<form><input type=""text"" name=""email""><input type=""password"" id=""Passwd""></form>")
+        Settings.savedurl2 = "http://mail.example/login.html"
+        Settings.savedusername2 = "me"
+        Settings.savedpassword2 = "secret"
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Go(form, "http://mail.example/login.html")
+        Assert.Equal("me", Page(form).Document.All("email").InnerText)
+        Assert.Equal("secret", Page(form).Document.All("Passwd").InnerText)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub ClosingSavesTheWindowAndThePageForTheNextStart()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser()
+        Settings.normalstartup = "restore"
+        Settings.privatebrowse = "true"
+        form.WindowState = FormWindowState.Normal
+        form.Size = New Drawing.Size(700, 400)
+        form.Location = New Drawing.Point(10, 20)
+        Go(form, A)
+        form.Close()
+        Assert.Equal(A, Settings.lastpage)
+        Assert.Equal("false", Settings.privatebrowse)
+        form = OpenBrowser(keep:=True)
+        Assert.Equal(New Drawing.Size(700, 400), form.Size)
+        Assert.True(Loaded(form, A))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Sub StartShowsSavedBookmarksAndStartupChoiceAndChecksForUpdates()
+        Serve("http://updates.example/files/version.html", "7.0")
+        ResetSettings()
+        Settings.firstrun = "true"
+        Settings.bm5 = "Five"
+        Settings.normalstartup = "blank"
+        Settings.homepage = A
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Assert.True(form.bm5.Visible)
+        Assert.Equal("Five", form.bm5.Text)
+        Assert.False(form.bm4.Visible)
+        Assert.True(Loaded(form, "about:blank"))
+        Assert.True(WaitFor(Function() form.updater.Document IsNot Nothing AndAlso form.updater.Document.Body.InnerText = "7.0"))
         form.Close()
     End Sub
 End Class

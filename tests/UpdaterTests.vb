@@ -1,12 +1,8 @@
 Public Class UpdaterTests
-    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "cv-updater-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly folder As String = WorkIn("Updater.exe", "old.dll")
 
     Public Sub New()
         Ui.Start()
-        Directory.CreateDirectory(folder)
-        File.WriteAllText(Path.Combine(folder, "Updater.exe"), "")
-        File.WriteAllText(Path.Combine(folder, "old.dll"), "")
-        Environment.CurrentDirectory = folder
         Serve("http://share.example/files/version.html", "<html><body>2.0</body></html>")
     End Sub
 
@@ -23,7 +19,7 @@ Public Class UpdaterTests
 
     <Fact>
     Sub ClosesWhenTheServedVersionIsInstalled()
-        File.WriteAllText(Path.Combine(folder, "Cloud Voyager 2.0.exe"), "")
+        File.WriteAllText("Cloud Voyager 2.0.exe", "")
         Dim form As New Updater.Form1()
         form.Show()
         Assert.True(WaitFor(Function() form.IsDisposed))
@@ -40,11 +36,10 @@ Public Class UpdaterTests
         Assert.True(WaitFor(Function() form.Button1.Enabled))
         form.Button1.PerformClick()
         Assert.Equal({"Updater.exe"}, Directory.GetFiles(folder).Select(Function(name) Path.GetFileName(name)))
-        File.Copy(program, Path.Combine(folder, "Cloud Voyager 2.0.exe"))
+        File.Copy(program, "Cloud Voyager 2.0.exe")
         Assert.True(WaitFor(Function() form.IsDisposed, 20000))
         Assert.Equal(100, form.ProgressBar1.Value)
-        Assert.True(WaitFor(Function() File.Exists("started.txt") AndAlso File.ReadAllLines("started.txt").Length = 2))
-        Assert.Equal({"cloudvoyager.exe", "Cloud Voyager 2.0.exe"}, File.ReadAllLines("started.txt"))
+        Assert.Equal({"cloudvoyager.exe", "Cloud Voyager 2.0.exe"}, Started(2))
         Assert.False(File.Exists("cloudvoyager.exe"))
     End Sub
 End Class

@@ -74,110 +74,7 @@ Partial Public Class Form1
 
 #Region "FavoritesLoadOnStartup"
 
-        ' Each of the 17 bookmark buttons is shown only when its setting is non-empty, and it
-        ' takes the stored text as its label.
-        If My.Settings.bm1 = "" Then
-            bm1.Visible = False
-        Else
-            bm1.Visible = True
-            bm1.Text = My.Settings.bm1
-        End If
-        If My.Settings.bm2 = "" Then
-            bm2.Visible = False
-        Else
-            bm2.Visible = True
-            bm2.Text = My.Settings.bm2
-        End If
-        If My.Settings.bm3 = "" Then
-            bm3.Visible = False
-        Else
-            bm3.Visible = True
-            bm3.Text = My.Settings.bm3
-        End If
-        If My.Settings.bm4 = "" Then
-            bm4.Visible = False
-        Else
-            bm4.Visible = True
-            bm4.Text = My.Settings.bm4
-        End If
-        If My.Settings.bm5 = "" Then
-            bm5.Visible = False
-        Else
-            bm5.Visible = True
-            bm5.Text = My.Settings.bm5
-        End If
-        If My.Settings.bm6 = "" Then
-            bm6.Visible = False
-        Else
-            bm6.Visible = True
-            bm6.Text = My.Settings.bm6
-        End If
-        If My.Settings.bm7 = "" Then
-            bm7.Visible = False
-        Else
-            bm7.Visible = True
-            bm7.Text = My.Settings.bm7
-        End If
-        If My.Settings.bm8 = "" Then
-            bm8.Visible = False
-        Else
-            bm8.Visible = True
-            bm8.Text = My.Settings.bm8
-        End If
-        If My.Settings.bm9 = "" Then
-            bm9.Visible = False
-        Else
-            bm9.Visible = True
-            bm9.Text = My.Settings.bm9
-        End If
-        If My.Settings.bm10 = "" Then
-            bm10.Visible = False
-        Else
-            bm10.Visible = True
-            bm10.Text = My.Settings.bm10
-        End If
-        If My.Settings.bm11 = "" Then
-            bm11.Visible = False
-        Else
-            bm11.Visible = True
-            bm11.Text = My.Settings.bm11
-        End If
-        If My.Settings.bm12 = "" Then
-            bm12.Visible = False
-        Else
-            bm12.Visible = True
-            bm12.Text = My.Settings.bm12
-        End If
-        If My.Settings.bm13 = "" Then
-            bm13.Visible = False
-        Else
-            bm13.Visible = True
-            bm13.Text = My.Settings.bm13
-        End If
-        If My.Settings.bm14 = "" Then
-            bm14.Visible = False
-        Else
-            bm14.Visible = True
-            bm14.Text = My.Settings.bm14
-        End If
-        If My.Settings.bm15 = "" Then
-            bm15.Visible = False
-        Else
-            bm15.Visible = True
-            bm15.Text = My.Settings.bm15
-        End If
-        If My.Settings.bm16 = "" Then
-            bm16.Visible = False
-        Else
-            bm16.Visible = True
-            bm16.Text = My.Settings.bm16
-        End If
-        If My.Settings.bm17 = "" Then
-            bm17.Visible = False
-        Else
-            bm17.Visible = True
-            bm17.Text = My.Settings.bm17
-        End If
+        ShowBookmarkButtons()
 
 #End Region
 
@@ -468,6 +365,331 @@ Partial Public Class Form1
 
     Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem.Click
         Options.ShowDialog()
+    End Sub
+
+#End Region
+
+
+#Region "Toolbar bookmarks"
+
+    Private Sub ShowBookmarkButtons()
+        ' Each of the 17 bookmark buttons is shown only when its setting is non-empty, and it
+        ' takes the stored text as its label.
+        If My.Settings.bm1 = "" Then
+            bm1.Visible = False
+        Else
+            bm1.Visible = True
+            bm1.Text = My.Settings.bm1
+        End If
+        If My.Settings.bm2 = "" Then
+            bm2.Visible = False
+        Else
+            bm2.Visible = True
+            bm2.Text = My.Settings.bm2
+        End If
+        If My.Settings.bm3 = "" Then
+            bm3.Visible = False
+        Else
+            bm3.Visible = True
+            bm3.Text = My.Settings.bm3
+        End If
+        If My.Settings.bm4 = "" Then
+            bm4.Visible = False
+        Else
+            bm4.Visible = True
+            bm4.Text = My.Settings.bm4
+        End If
+        If My.Settings.bm5 = "" Then
+            bm5.Visible = False
+        Else
+            bm5.Visible = True
+            bm5.Text = My.Settings.bm5
+        End If
+        If My.Settings.bm6 = "" Then
+            bm6.Visible = False
+        Else
+            bm6.Visible = True
+            bm6.Text = My.Settings.bm6
+        End If
+        If My.Settings.bm7 = "" Then
+            bm7.Visible = False
+        Else
+            bm7.Visible = True
+            bm7.Text = My.Settings.bm7
+        End If
+        If My.Settings.bm8 = "" Then
+            bm8.Visible = False
+        Else
+            bm8.Visible = True
+            bm8.Text = My.Settings.bm8
+        End If
+        If My.Settings.bm9 = "" Then
+            bm9.Visible = False
+        Else
+            bm9.Visible = True
+            bm9.Text = My.Settings.bm9
+        End If
+        If My.Settings.bm10 = "" Then
+            bm10.Visible = False
+        Else
+            bm10.Visible = True
+            bm10.Text = My.Settings.bm10
+        End If
+        If My.Settings.bm11 = "" Then
+            bm11.Visible = False
+        Else
+            bm11.Visible = True
+            bm11.Text = My.Settings.bm11
+        End If
+        If My.Settings.bm12 = "" Then
+            bm12.Visible = False
+        Else
+            bm12.Visible = True
+            bm12.Text = My.Settings.bm12
+        End If
+        If My.Settings.bm13 = "" Then
+            bm13.Visible = False
+        Else
+            bm13.Visible = True
+            bm13.Text = My.Settings.bm13
+        End If
+        If My.Settings.bm14 = "" Then
+            bm14.Visible = False
+        Else
+            bm14.Visible = True
+            bm14.Text = My.Settings.bm14
+        End If
+        If My.Settings.bm15 = "" Then
+            bm15.Visible = False
+        Else
+            bm15.Visible = True
+            bm15.Text = My.Settings.bm15
+        End If
+        If My.Settings.bm16 = "" Then
+            bm16.Visible = False
+        Else
+            bm16.Visible = True
+            bm16.Text = My.Settings.bm16
+        End If
+        If My.Settings.bm17 = "" Then
+            bm17.Visible = False
+        Else
+            bm17.Visible = True
+            bm17.Text = My.Settings.bm17
+        End If
+    End Sub
+
+    Private Sub bmhold_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bmhold.Tick
+        bmhold.Stop()
+        ShowBookmarkButtons()
+    End Sub
+
+#End Region
+
+#Region "Go, Search, Stop and Reload"
+
+    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
+        TextBox1_KeyDown(TextBox1, New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    Private Sub TextBox2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            ToolStripButton6_Click(ToolStripButton6, e)
+        End If
+    End Sub
+
+    Private Sub StopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopToolStripMenuItem.Click, ToolStripButton2.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Stop()
+    End Sub
+
+    Private Sub ReloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadToolStripMenuItem.Click, ToolStripButton3.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Refresh()
+    End Sub
+
+#End Region
+
+#Region "Page Source"
+
+    Private Sub PageSourceToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSourceToolStripMenuItem1.Click, PageSourceToolStripMenuItem.Click
+        Dim source As New Form
+        Dim box As New TextBox
+        box.Multiline = True
+        box.ReadOnly = True
+        box.ScrollBars = ScrollBars.Both
+        box.Dock = DockStyle.Fill
+        box.Text = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentText
+        source.Text = "Page Source"
+        source.Size = New Size(640, 480)
+        source.Controls.Add(box)
+        source.Show()
+    End Sub
+
+#End Region
+
+#Region "Tray"
+
+    Private Sub HideBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HideBrowserToolStripMenuItem.Click
+        Me.Hide()
+        NotifyIcon1.Visible = True
+    End Sub
+
+    Private Sub ShowProgramToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowProgramToolStripMenuItem.Click
+        Me.Show()
+        NotifyIcon1.Visible = False
+    End Sub
+
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click, ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+#End Region
+
+#Region "History and privacy"
+
+    Private Sub ClearAllHistoryToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAllHistoryToolStripMenuItem1.Click, ClearAllHistoryToolStripMenuItem2.Click, ClearAllHistoryToolStripMenuItem.Click
+        My.Settings.history.Clear()
+        My.Settings.Save()
+    End Sub
+
+    Private Sub StartPrivateBrowsingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartPrivateBrowsingToolStripMenuItem.Click
+        ' Timer2 and Home record no history until Form1_FormClosed turns this off again.
+        My.Settings.privatebrowse = "true"
+        My.Settings.Save()
+    End Sub
+
+#End Region
+
+#Region "Saved logins"
+
+    ''' <summary>
+    ''' The current address and the typed credentials go into the first free slot of six, which
+    ''' Timer2 fills into that page's login fields.
+    ''' </summary>
+    Private Sub Savepasswordmenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Savepasswordmenuitem.Click
+        Dim url As String = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
+        Dim username As String = InputBox("User name for " & url, "Save Login Credentials")
+        Dim password As String = InputBox("Password for " & url, "Save Login Credentials")
+        For i As Integer = 1 To 6
+            If My.Settings("savedurl" & i) = "" Then
+                My.Settings("savedurl" & i) = url
+                My.Settings("savedusername" & i) = username
+                My.Settings("savedpassword" & i) = password
+                My.Settings.Save()
+                Exit For
+            End If
+        Next
+    End Sub
+
+#End Region
+
+#Region "Bookmarks"
+
+    Private Sub AddToBookmarksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToBookmarksToolStripMenuItem.Click
+        Dim page As WebBrowser = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser)
+        My.Settings.bookmarktitles.Add(page.DocumentTitle)
+        My.Settings.bookmarkurl.Add(page.Url.ToString)
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
+    ''' The page goes into the first empty toolbar slot; bmhold then shows the buttons.
+    ''' </summary>
+    Private Sub AddToToolbarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToToolbarToolStripMenuItem.Click
+        Dim page As WebBrowser = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser)
+        For i As Integer = 1 To 17
+            If My.Settings("bm" & i) = "" Then
+                My.Settings("bm" & i) = page.DocumentTitle
+                My.Settings("l" & i) = page.Url.ToString
+                My.Settings.Save()
+                Exit For
+            End If
+        Next
+        bmhold.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Button bmN goes to the address lN.
+    ''' </summary>
+    Private Sub bm1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bm1.Click, bm2.Click, bm3.Click, bm4.Click, bm5.Click, bm6.Click, bm7.Click, bm8.Click, bm9.Click, bm10.Click, bm11.Click, bm12.Click, bm13.Click, bm14.Click, bm15.Click, bm16.Click, bm17.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings("l" & CType(sender, ToolStripButton).Name.Substring(2)))
+    End Sub
+
+    Private Sub GoToBookmarkedPageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToBookmarkedPageToolStripMenuItem.Click, EditBookmarksToolStripMenuItem.Click
+        bookmarks.Show()
+    End Sub
+
+#End Region
+
+#Region "Progress"
+
+    Private Sub WebBrowser1_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser1.ProgressChanged
+        If e.MaximumProgress > 0 Then
+            ProgressBar1.Visible = True
+            ProgressBar1.Value = CInt(Math.Min(e.CurrentProgress, e.MaximumProgress) * 100 / e.MaximumProgress)
+        End If
+    End Sub
+
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+        holdprogressbar.Start()
+    End Sub
+
+    Private Sub holdprogressbar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles holdprogressbar.Tick
+        holdprogressbar.Stop()
+        ProgressBar1.Visible = False
+    End Sub
+
+#End Region
+
+#Region "Check for Updates"
+
+    ''' <summary>
+    ''' The hidden updater page holds the newest version. As in the updater, no update is needed
+    ''' when "Cloud Voyager [version].exe" is in the program's folder. Any failure here is ignored.
+    ''' </summary>
+    Private Sub updatecheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updatecheck.Tick
+        updatecheck.Stop()
+        Try
+            Dim newversion As String = updater.Document.Body.InnerText.Trim()
+            If Not My.Computer.FileSystem.FileExists("Cloud Voyager " & newversion & ".exe") Then
+                If MsgBox("Cloud Voyager " & newversion & " is available. Would you like to update now?", vbYesNo) = vbYes Then
+                    Process.Start("Updater.exe")
+                End If
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        Process.Start("Updater.exe")
+    End Sub
+
+#End Region
+
+#Region "Help and pages"
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, AboutToolStripMenuItem1.Click
+        MsgBox(Application.ProductName & " " & Application.ProductVersion)
+    End Sub
+
+    Private Sub HelpContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpContentsToolStripMenuItem.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://updates.example/help.html")
+    End Sub
+
+    Private Sub ReportABugToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportABugToolStripMenuItem.Click, ReportABugToolStripMenuItem1.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://updates.example/bugreport.html")
+    End Sub
+
+    Private Sub TermsAndConditionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TermsAndConditionsToolStripMenuItem.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://updates.example/terms.html")
+    End Sub
+
+    Private Sub WeatherStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeatherStripButton.Click
+        CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://weather.example/")
+    End Sub
+
+    Private Sub DownloadYoutubeVideoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadYoutubeVideoToolStripMenuItem.Click
+        Dim page As WebBrowser = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser)
+        page.Navigate("http://share.example/youtube.html?url=" & page.Url.ToString)
     End Sub
 
 #End Region

@@ -90,7 +90,8 @@ Public Class Engine
     Private current As Object = StandIn.Wrap(New Document("about:blank", ""), GetType(IDocument))
     Private client As WebClient
     Private control As System.Windows.Forms.WebBrowser
-    Private enabled As Boolean
+    Private loads As Integer
+    Private loading As Boolean
 
     Public Event LoadStarted As LoadStartedEventHandler
     Public Event LoadCommited As LoadCommitedEventHandler
@@ -105,7 +106,6 @@ Public Class Engine
     Public Function Load(handle As IntPtr, width As Integer, height As Integer) As Boolean
         control = TryCast(System.Windows.Forms.Control.FromHandle(handle), System.Windows.Forms.WebBrowser)
         If control IsNot Nothing Then
-            enabled = control.Enabled
             AddHandler control.DocumentCompleted, Sub(sender, e) ReadDocument(control)
         End If
         Return True
@@ -178,50 +178,55 @@ Public Class Engine
     End Sub
 
     ''' <summary>
-    ''' Mono's WebBrowser.Refresh overrides Control.Refresh, so the control reloads its page each
-    ''' time it is enabled or disabled, as when a message box opens over its window. .NET only
-    ''' repaints then, and so does this engine: a refresh that comes with a change of Enabled keeps
-    ''' the page and marks it ready again.
+    ''' Mono's WebBrowser.Refresh overrides Control.Refresh, so the refreshes that Windows Forms
+    ''' makes itself (when the control is hidden, enabled or disabled) reload the page. .NET only
+    ''' repaints then, and so does this engine: a refresh called from inside Windows Forms keeps
+    ''' the page and, unless a page is loading, marks it ready again.
     ''' </summary>
     Public Sub Reload([option] As ReloadOption)
-        If control IsNot Nothing AndAlso control.Enabled <> enabled Then
-            enabled = control.Enabled
+        Dim frames As StackFrame() = New StackTrace().GetFrames()
+        Dim refresh As Integer = Array.FindLastIndex(frames, Function(frame) frame.GetMethod()?.DeclaringType Is GetType(System.Windows.Forms.WebBrowser) AndAlso frame.GetMethod().Name = "Refresh")
+        If control Is Nothing OrElse refresh < 0 OrElse frames(refresh + 1).GetMethod()?.DeclaringType?.Assembly IsNot control.GetType().Assembly Then
+            Open(Document.Url)
+        ElseIf Not loading Then
             GetType(System.Windows.Forms.WebBrowserBase).GetField("documentReady", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(control, True)
             ReadDocument(control)
-        Else
-            Open(Document.Url)
         End If
     End Sub
 
     Public Sub [Stop]()
+        loads += 1
+        loading = False
         If client IsNot Nothing Then client.CancelAsync()
     End Sub
 
     ''' <summary>
     ''' Loads one address without touching the history. The answer arrives on the caller's
-    ''' synchronization context, as a page that loads in the background does.
+    ''' synchronization context, as a page that loads in the background does, unless another
+    ''' load or Stop came first.
     ''' </summary>
     Private Sub Open(url As String)
         [Stop]()
+        Dim load As Integer = loads
         Dim started As New LoadStartedEventArgs(url, "")
         RaiseEvent LoadStarted(Me, started)
         If started.Cancel Then Return
+        loading = True
         If url = "about:blank" Then
             Dim context As SynchronizationContext = If(SynchronizationContext.Current, New SynchronizationContext())
-            context.Post(Sub(state) Show(url, ""), Nothing)
+            context.Post(Sub(state) If load = loads Then Show(url, ""), Nothing)
             Return
         End If
         client = New WebClient()
         AddHandler client.DownloadProgressChanged, Sub(sender, e) RaiseEvent ProgressChanged(Me, New ProgressChangedEventArgs(CInt(e.BytesReceived), CInt(e.TotalBytesToReceive)))
-        AddHandler client.DownloadDataCompleted, AddressOf Downloaded
+        AddHandler client.DownloadDataCompleted, Sub(sender, e) If load = loads AndAlso Not e.Cancelled Then Downloaded(e)
         client.DownloadDataAsync(New Uri(url), url)
     End Sub
 
     ''' <summary>
     ''' An error answer still shows its body; a failure with no answer shows its message.
     ''' </summary>
-    Private Sub Downloaded(sender As Object, e As DownloadDataCompletedEventArgs)
-        If e.Cancelled Then Return
+    Private Sub Downloaded(e As DownloadDataCompletedEventArgs)
         Dim html As String
         Dim failure As WebException = TryCast(e.Error, WebException)
         If e.Error Is Nothing Then
@@ -235,6 +240,7 @@ Public Class Engine
     End Sub
 
     Private Sub Show(url As String, html As String)
+        loading = False
         current = StandIn.Wrap(New Document(url, html), GetType(IDocument))
         RaiseEvent LoadCommited(Me, New LoadCommitedEventArgs(url))
         RaiseEvent ProgressChanged(Me, New ProgressChangedEventArgs(html.Length, html.Length))
