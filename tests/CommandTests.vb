@@ -82,6 +82,7 @@ Public Class CommandTests
         Settings.homepage = A
         form.ToolStripButton1.PerformClick()
         Assert.Empty(Settings.history)
+        ' Home started Timer1; closing before it ticks leaves the test runner hanging after the test.
         Pump(1500)
         form.Close()
         Assert.Equal("false", Settings.privatebrowse)
