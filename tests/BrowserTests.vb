@@ -7,6 +7,8 @@ Public Class BrowserTests
 
     Public Sub New()
         Ui.Start()
+        ResetSettings()
+        Settings.firstrun = "true"
         Serve(A, "<html><head><title>Page A</title></head><body>Hi</body></html>")
         Serve(B, "<title>Page B</title>")
     End Sub
@@ -14,7 +16,6 @@ Public Class BrowserTests
     <Fact>
     Sub WindowOpensOnTheHomePage()
         Settings.homepage = A
-        Settings.firstrun = "true"
         Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
         Assert.True(Loaded(form, A))
         Assert.Equal("Page A", form.WebBrowser1.DocumentTitle)
@@ -183,8 +184,6 @@ Public Class BrowserTests
     <Fact>
     Sub StartShowsSavedBookmarksAndStartupChoiceAndChecksForUpdates()
         Serve("http://updates.example/files/version.html", "7.0")
-        ResetSettings()
-        Settings.firstrun = "true"
         Settings.bm5 = "Five"
         Settings.normalstartup = "blank"
         Settings.homepage = A
