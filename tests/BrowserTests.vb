@@ -196,3 +196,31 @@ Public Class BrowserTests
         form.Close()
     End Sub
 End Class
+
+''' <summary>
+''' The browser started as a first run has its settings: no user.config, no setting assigned.
+''' </summary>
+Public Class FirstRunTests
+    Private Const A As String = "http://www.example.com/a.html"
+
+    <Fact>
+    Sub FirstRunKeepsTheDefaultsTheHistoryAndTheBookmarks()
+        Ui.Start()
+        Serve(A, "<title>Page A</title>")
+        ' The file that Mono's settings provider reads, which ConfigurationManager does not name.
+        Dim unused As String = Settings.firstrun
+        Dim provider As Type = GetType(Configuration.LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
+        File.Delete(Path.Combine(CStr(provider.GetField("userLocalPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)), "user.config"))
+        Settings.Reload()
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Assert.Equal({"Welcome"}, Messages)
+        Go(form, A)
+        form.AddToBookmarksToolStripMenuItem.PerformClick()
+        Settings.Reload()
+        Assert.Equal("false", Settings.privatebrowse)
+        Assert.Equal({A}, Settings.history.Cast(Of String)())
+        Assert.Equal({"Page A"}, Settings.bookmarktitles.Cast(Of String)())
+        Assert.Equal({A}, Settings.bookmarkurl.Cast(Of String)())
+        form.Close()
+    End Sub
+End Class
