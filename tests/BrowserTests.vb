@@ -182,6 +182,16 @@ Public Class BrowserTests
     End Sub
 
     <Fact>
+    Sub WindowOpensWhereItWasClosed()
+        Settings.closedlocation = New Drawing.Point(40, 60)
+        Settings.closedsize = New Drawing.Size(800, 500)
+        Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
+        Assert.Equal(New Drawing.Point(40, 60), form.Location)
+        Assert.Equal(New Drawing.Size(800, 500), form.Size)
+        form.Close()
+    End Sub
+
+    <Fact>
     Sub StartShowsSavedBookmarksAndStartupChoiceAndChecksForUpdates()
         Serve("http://updates.example/files/version.html", "7.0")
         Settings.bm5 = "Five"

@@ -53,6 +53,7 @@ Partial Public Class Form1
             Me.WindowState = FormWindowState.Maximized
         Else
             Me.Size = My.Settings.closedsize
+            Me.StartPosition = FormStartPosition.Manual
             Me.Location = My.Settings.closedlocation
         End If
 
