@@ -101,11 +101,13 @@ Public Class Engine
     ''' <summary>
     ''' Mono's WebBrowser reads DocumentTitle from the HtmlDocument that only its Document
     ''' property makes, so the engine reads Document first when each page completes, as the
-    ''' control's first DocumentCompleted handler.
+    ''' control's first DocumentCompleted handler. The control's finalizer would call Shutdown
+    ''' through the proxy, which Mono cannot do while the program exits; there is nothing to shut.
     ''' </summary>
     Public Function Load(handle As IntPtr, width As Integer, height As Integer) As Boolean
         control = TryCast(System.Windows.Forms.Control.FromHandle(handle), System.Windows.Forms.WebBrowser)
         If control IsNot Nothing Then
+            GC.SuppressFinalize(control)
             AddHandler control.DocumentCompleted, Sub(sender, e) ReadDocument(control)
         End If
         Return True
