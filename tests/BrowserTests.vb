@@ -217,7 +217,8 @@ Public Class FirstRunTests
     Sub FirstRunKeepsTheDefaultsTheHistoryAndTheBookmarks()
         Ui.Start()
         Serve(A, "<title>Page A</title>")
-        ' The file that Mono's settings provider reads, which ConfigurationManager does not name.
+        ' Deletes the file that Mono's settings provider reads (ConfigurationManager names another);
+        ' the provider works out its folder when a setting is first read.
         Dim unused As String = Settings.firstrun
         Dim provider As Type = GetType(Configuration.LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
         File.Delete(Path.Combine(CStr(provider.GetField("userLocalPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)), "user.config"))
