@@ -42,4 +42,15 @@ Public Class UpdaterTests
         Assert.Equal({"cloudvoyager.exe", "Cloud Voyager 2.0.exe"}, Started(2))
         Assert.False(File.Exists("cloudvoyager.exe"))
     End Sub
+
+    <Fact>
+    Sub SaysWhenTheDownloadFails()
+        Dim form As New Updater.Form1()
+        form.Show()
+        Assert.True(WaitFor(Function() form.Button1.Enabled))
+        form.Button1.PerformClick()
+        Assert.True(WaitFor(Function() Messages.Contains("Failed to download update.")))
+        Assert.False(File.Exists("cloudvoyager.exe"))
+        form.Close()
+    End Sub
 End Class

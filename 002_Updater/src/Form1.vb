@@ -49,8 +49,8 @@ Public Class Form1
     End Sub
 
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
-        Button1.Enabled = True
         If WebBrowser1.Url.ToString = "http://share.example/files/version.html" Then
+            Button1.Enabled = True
             ListBox1.Items.Add("Cloud Voyager Version " & WebBrowser1.Document.Body.InnerText)
             version = WebBrowser1.Document.Body.InnerText
             Dim newversion As String = version.Trim()
@@ -64,12 +64,12 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Label2.Show()
-        Try
-            For Each row In ListBox2.Items
+        For Each row In ListBox2.Items
+            Try
                 My.Computer.FileSystem.DeleteFile(row)
-            Next
-        Catch
-        End Try
+            Catch
+            End Try
+        Next
 
         Timer1.Start()
         MsgBox("This may take a few minutes. Please be patient and don't open any programs.")
@@ -78,8 +78,13 @@ Public Class Form1
 
     Private Sub httpclient_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles httpclient.DownloadProgressChanged
         ProgressBar1.Value = e.ProgressPercentage
-        If e.ProgressPercentage = "100" Then
+    End Sub
+
+    Private Sub httpclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles httpclient.DownloadFileCompleted
+        If e.Error Is Nothing Then
             installing.Start()
+        Else
+            MsgBox("Failed to download update.")
         End If
     End Sub
 
@@ -118,6 +123,7 @@ Public Class Form1
             Process.Start(executefile)
             Me.Close()
         Catch
+            MsgBox("Failed to open executable.")
         End Try
     End Sub
 
