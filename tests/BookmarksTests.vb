@@ -4,6 +4,7 @@
 Public Class BookmarksTests
     Private Const A As String = "http://www.example.com/a.html"
     Private Const B As String = "http://www.example.com/b.html"
+    Private Const C As String = "http://www.example.com/c.html"
     Private ReadOnly form As Cloud_Voyager_1._0.Form1
     Private ReadOnly window As Cloud_Voyager_1._0.bookmarks
 
@@ -17,8 +18,8 @@ Public Class BookmarksTests
         Settings.l2 = A
         Settings.bm5 = "Five"
         Settings.l5 = B
-        Settings.bookmarktitles.AddRange({"Page A", "Page B"})
-        Settings.bookmarkurl.AddRange({A, B})
+        Settings.bookmarktitles.AddRange({"Page A", "Page B", "Page A"})
+        Settings.bookmarkurl.AddRange({A, B, C})
         form = OpenBrowser(keep:=True)
         window = Cloud_Voyager_1._0.My.MyProject.Forms.bookmarks
         window.Show()
@@ -43,16 +44,18 @@ Public Class BookmarksTests
 
     <Fact>
     Sub SavedListGoesToCopiesAndRemovesBothLists()
-        Assert.Equal({"Page A", "Page B"}, window.ListBox2.Items.Cast(Of String)())
+        Assert.Equal({"Page A", "Page B", "Page A"}, window.ListBox2.Items.Cast(Of String)())
         window.ListBox2.SelectedIndex = 1
         Handle(window, "ListBox2_DoubleClick", EventArgs.Empty)
         Assert.True(Loaded(form, B))
         window.Button5.PerformClick()
         Assert.Equal(B, Clipboard.GetText())
-        window.ListBox2.SelectedIndex = 0
+        ' The selected row goes, from both lists and the window, though its title stands earlier too.
+        window.ListBox2.SelectedIndex = 2
         window.Button4.PerformClick()
-        Assert.Equal({"Page B"}, Settings.bookmarktitles.Cast(Of String)())
-        Assert.Equal({B}, Settings.bookmarkurl.Cast(Of String)())
+        Assert.Equal({"Page A", "Page B"}, Settings.bookmarktitles.Cast(Of String)())
+        Assert.Equal({A, B}, Settings.bookmarkurl.Cast(Of String)())
+        Assert.Equal({"Page A", "Page B"}, window.ListBox2.Items.Cast(Of String)())
         window.Button3.PerformClick()
         Assert.Empty(Settings.bookmarktitles)
         Assert.Empty(Settings.bookmarkurl)

@@ -64,6 +64,15 @@ Public Class BrowserTests
         Assert.Equal("Page A", form.TabControl1.SelectedTab.Text)
         Assert.Equal("Page A - Cloud Voyager", form.Text)
         Assert.Equal({A}, Settings.history.Cast(Of String)())
+        ' A page with an icon, loaded in a tab that is not the last one, leaves that tab selected.
+        Using icon As Stream = File.Create(Path.Combine(Pages, "www.example.com", "favicon.ico"))
+            Drawing.SystemIcons.Application.Save(icon)
+        End Using
+        form.NewTabToolStripMenuItem.PerformClick()
+        form.TabControl1.SelectedIndex = 0
+        Go(form, B)
+        Assert.Equal(0, form.TabControl1.SelectedIndex)
+        Assert.Equal("Page B", form.TabControl1.SelectedTab.Text)
         form.Close()
     End Sub
 
@@ -83,11 +92,11 @@ Public Class BrowserTests
     Sub SearchOpensATabAtTheChosenSite()
         Settings.searchdefault = "yahoo"
         Dim form As Cloud_Voyager_1._0.Form1 = OpenBrowser(keep:=True)
-        form.TextBox2.Text = "cats"
+        form.TextBox2.Text = "cats & dogs"
         form.ToolStripButton6.PerformClick()
         Assert.Equal(2, form.TabControl1.TabCount)
         Assert.Equal(1, form.TabControl1.SelectedIndex)
-        Assert.True(WaitFor(Function() Page(form).Url IsNot Nothing AndAlso Page(form).Url.ToString().StartsWith("http://search.yahoo.com/search?p=cats&")))
+        Assert.True(WaitFor(Function() Page(form).Url IsNot Nothing AndAlso Page(form).Url.AbsoluteUri.StartsWith("http://search.yahoo.com/search?p=cats%20%26%20dogs&")))
         form.Close()
     End Sub
 

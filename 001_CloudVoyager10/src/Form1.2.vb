@@ -14,7 +14,6 @@ Partial Public Class Form1
             Dim u As New Uri(TextBox1.Text)
             Dim ms As New System.IO.MemoryStream(webclient.DownloadData("http://" + u.Host + "/favicon.ico"))
             Dim ico As New Icon(ms)
-            TabControl1.SelectTab(TabControl1.TabCount - 1)
             TabControl1.SelectedTab.ImageIndex = TabControl1.SelectedIndex
             ImageList1.Images.Add(TabControl1.SelectedIndex, ico.ToBitmap)
             PictureBox3.Image = ico.ToBitmap
@@ -28,7 +27,7 @@ Partial Public Class Form1
         End If
         Dim r As String
         r = Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle)
-        If r > 35 Then
+        If r > 80 Then
             Dim titletext As Object = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80)
             Me.Text = titletext & "... - Cloud Voyager"
         End If
@@ -52,7 +51,6 @@ Partial Public Class Form1
             Dim u As New Uri(TextBox1.Text)
             Dim ms As New System.IO.MemoryStream(webclient.DownloadData("http://" + u.Host + "/favicon.ico"))
             Dim ico As New Icon(ms)
-            TabControl1.SelectTab(TabControl1.TabCount - 1)
             TabControl1.SelectedTab.ImageIndex = TabControl1.SelectedIndex
             ImageList1.Images.Add(TabControl1.SelectedIndex, ico.ToBitmap)
             PictureBox3.Image = ico.ToBitmap
@@ -66,7 +64,7 @@ Partial Public Class Form1
         End If
         Dim r As String
         r = Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle)
-        If r > 35 Then
+        If r > 80 Then
             Dim titletext As Object = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80)
             Me.Text = titletext & "... - Cloud Voyager"
         End If

@@ -29,13 +29,15 @@ Partial Public Class Form1
             My.Settings.Save()
         Else
             My.Settings.defaultsize = "normal"
-            My.Settings.closedsize = Me.Size
-            My.Settings.closedlocation = Me.Location
+            ' A minimized window keeps its normal size and place in RestoreBounds.
+            My.Settings.closedsize = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
+            My.Settings.closedlocation = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
             My.Settings.Save()
         End If
         ' The last page is read from the selected tab's first control, so every tab page must keep
-        ' its WebBrowser at Controls(0). The "restore" startup option navigates to this saved URL.
-        My.Settings.lastpage = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
+        ' its WebBrowser at Controls(0). The "restore" startup option navigates to this saved URL;
+        ' a tab that has no page yet saves none.
+        My.Settings.lastpage = CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Url?.ToString
         ' Private browsing is switched off on every close, so each session starts with history
         ' recording on.
         My.Settings.privatebrowse = "false"
@@ -153,8 +155,8 @@ Partial Public Class Form1
             ' by these keys.
             ImageList1.Images.Add(Me.TabControl1.SelectedIndex, My.Resources.page)
             ImageList1.Images.Add(Me.TabControl1.TabCount, My.Resources.page)
-            ' The search box text is joined into the query string exactly as typed.
-            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.google.com/search?hl=en&q=" & Me.TextBox2.Text & "&btnG=Google+Search&meta=")
+            ' The search box text is escaped into the query string.
+            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.google.com/search?hl=en&q=" & Uri.EscapeDataString(Me.TextBox2.Text) & "&btnG=Google+Search&meta=")
         End If
 
         If My.Settings.searchdefault = "yahoo" Then
@@ -167,7 +169,7 @@ Partial Public Class Form1
             Me.TabControl1.SelectedTab.ImageIndex = Me.TabControl1.SelectedIndex
             ImageList1.Images.Add(Me.TabControl1.SelectedIndex, My.Resources.page)
             ImageList1.Images.Add(Me.TabControl1.TabCount, My.Resources.page)
-            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://search.yahoo.com/search?p=" & Me.TextBox2.Text & "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
+            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://search.yahoo.com/search?p=" & Uri.EscapeDataString(Me.TextBox2.Text) & "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
 
         End If
 
@@ -181,7 +183,7 @@ Partial Public Class Form1
             Me.TabControl1.SelectedTab.ImageIndex = Me.TabControl1.SelectedIndex
             ImageList1.Images.Add(Me.TabControl1.SelectedIndex, My.Resources.page)
             ImageList1.Images.Add(Me.TabControl1.TabCount, My.Resources.page)
-            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.youtube.com/results?search_query=" & Me.TextBox2.Text & "&search_type=&aq=-1&oq=")
+            CType(Me.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.youtube.com/results?search_query=" & Uri.EscapeDataString(Me.TextBox2.Text) & "&search_type=&aq=-1&oq=")
 
         End If
         Timer2.Start()

@@ -492,18 +492,15 @@ Public Class bookmarks
     End Sub
 
     ''' <summary>
-    ''' The title is removed by value but the URL by position. ListBox2 is updated last because
-    ''' removing its item changes SelectedIndex, which RemoveAt still needs.
+    ''' The title and the URL are removed by position. ListBox2 is updated last because removing
+    ''' its item changes SelectedIndex, which the lists' RemoveAt still needs.
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Try
-            ' Remove drops the first title equal to the text. For example, with titles "A", "B",
-            ' "A" and the third row selected, the first "A" goes while bookmarkurl loses its third
-            ' entry.
-            My.Settings.bookmarktitles.Remove(ListBox2.Text)
+            My.Settings.bookmarktitles.RemoveAt(ListBox2.SelectedIndex)
             My.Settings.bookmarkurl.RemoveAt(ListBox2.SelectedIndex)
             My.Settings.Save()
-            ListBox2.Items.Remove(ListBox2.Text)
+            ListBox2.Items.RemoveAt(ListBox2.SelectedIndex)
         Catch
         End Try
     End Sub
