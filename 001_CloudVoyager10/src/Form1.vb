@@ -30,8 +30,9 @@ Partial Public Class Form1
         Else
             My.Settings.defaultsize = "normal"
             ' A minimized window keeps its normal size and place in RestoreBounds.
-            My.Settings.closedsize = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Size, Me.Size)
-            My.Settings.closedlocation = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Location, Me.Location)
+            Dim bounds As Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+            My.Settings.closedsize = bounds.Size
+            My.Settings.closedlocation = bounds.Location
             My.Settings.Save()
         End If
         ' The last page is read from the selected tab's first control, so every tab page must keep
