@@ -19,17 +19,11 @@ Partial Public Class Form1
             PictureBox3.Image = ico.ToBitmap
         Catch : End Try
         Me.Text = CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle + " - Cloud Voyager"
-        Dim s As String
-        s = Len(TabControl1.SelectedTab.Text)
-        If s > 28 Then
-            Dim tabtext As Object = Mid(TabControl1.SelectedTab.Text, 1, 28)
-            TabControl1.SelectedTab.Text = tabtext & "..."
+        If Len(TabControl1.SelectedTab.Text) > 28 Then
+            TabControl1.SelectedTab.Text = Mid(TabControl1.SelectedTab.Text, 1, 28) & "..."
         End If
-        Dim r As String
-        r = Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle)
-        If r > 80 Then
-            Dim titletext As Object = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80)
-            Me.Text = titletext & "... - Cloud Voyager"
+        If Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle) > 80 Then
+            Me.Text = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80) & "... - Cloud Voyager"
         End If
     End Sub
 
@@ -56,17 +50,11 @@ Partial Public Class Form1
             PictureBox3.Image = ico.ToBitmap
         Catch : End Try
 
-        Dim s As String
-        s = Len(TabControl1.SelectedTab.Text)
-        If s > 28 Then
-            Dim tabtext As Object = Mid(TabControl1.SelectedTab.Text, 1, 28)
-            TabControl1.SelectedTab.Text = tabtext & "..."
+        If Len(TabControl1.SelectedTab.Text) > 28 Then
+            TabControl1.SelectedTab.Text = Mid(TabControl1.SelectedTab.Text, 1, 28) & "..."
         End If
-        Dim r As String
-        r = Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle)
-        If r > 80 Then
-            Dim titletext As Object = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80)
-            Me.Text = titletext & "... - Cloud Voyager"
+        If Len(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle) > 80 Then
+            Me.Text = Mid(CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).DocumentTitle, 1, 80) & "... - Cloud Voyager"
         End If
 
         If CType(TabControl1.SelectedTab.Controls.Item(0), WebBrowser).Url.ToString = My.Settings.savedurl1 Then
@@ -234,7 +222,7 @@ Partial Public Class Form1
             My.Settings.changedtab = "false"
             My.Settings.Save()
             Dim NewTab1 As New WebBrowser
-            Me.TabControl1.TabPages.Add(1, "Untitled")
+            Me.TabControl1.TabPages.Add("1", "Untitled")
             TabControl1.SelectTab(TabControl1.TabCount - 1)
             NewTab1.Name = "WebBrowser"
             NewTab1.AllowWebBrowserDrop = False
@@ -251,7 +239,7 @@ Partial Public Class Form1
         If e.KeyCode = Keys.W Then
             My.Settings.changedtab = "false"
             My.Settings.Save()
-            If TabControl1.TabCount = "1" Then
+            If TabControl1.TabCount = 1 Then
 
             Else
                 Me.TabControl1.TabPages.Remove(TabControl1.SelectedTab)

@@ -349,9 +349,8 @@ Partial Public Class Form1
     Private Sub CloseTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTab.Click
         My.Settings.changedtab = "false"
         My.Settings.Save()
-        ' VB converts the string "1" for a numeric comparison, so the last remaining tab is never
-        ' closed.
-        If TabControl1.TabCount = "1" Then
+        ' The last remaining tab is never closed.
+        If TabControl1.TabCount = 1 Then
 
         Else
             Me.TabControl1.TabPages.Remove(Me.TabControl1.SelectedTab)
