@@ -34,7 +34,7 @@ Public Class EngineCreatorAttribute
     Inherits ProxyAttribute
 
     Public Overrides Function CreateInstance(serverType As Type) As MarshalByRefObject
-        Return CType(New StandIn(New Engine(), serverType).GetTransparentProxy(), MarshalByRefObject)
+        Return CType(StandIn.Wrap(New Engine(), serverType), MarshalByRefObject)
     End Function
 End Class
 
